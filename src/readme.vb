@@ -1,0 +1,3 @@
+Public Class readme
+
+End Class
