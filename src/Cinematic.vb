@@ -428,7 +428,7 @@ Public Class Cinematic
         System.IO.File.WriteAllBytes(Application.StartupPath & "\temp\dummy1.bin", Ziel1)
 
         Dim startzlib As New Process()
-        startzlib.StartInfo.WorkingDirectory = Application.StartupPath & ".\temp\"
+        startzlib.StartInfo.WorkingDirectory = Application.StartupPath & "/temp/"
         startzlib.StartInfo.FileName = "zlibtool.exe"
         ' The -d switch inflates dummy.bin into dummy.bin.unzlib, which ButtonEntpackenRelink then
         ' copies. WaitForExit keeps that copy from starting before the tool has finished.
@@ -441,7 +441,7 @@ Public Class Cinematic
         startzlib.Close()
 
         Dim startzlib1 As New Process()
-        startzlib1.StartInfo.WorkingDirectory = Application.StartupPath & ".\temp\"
+        startzlib1.StartInfo.WorkingDirectory = Application.StartupPath & "/temp/"
         startzlib1.StartInfo.FileName = "zlibtool.exe"
         startzlib1.StartInfo.Arguments = "dummy1.bin -d"
         startzlib1.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -473,7 +473,7 @@ Public Class Cinematic
         System.IO.File.WriteAllBytes(Application.StartupPath & "\temp\dummy1.bin", Ziel1)
 
         Dim startzlib As New Process()
-        startzlib.StartInfo.WorkingDirectory = Application.StartupPath & ".\temp\"
+        startzlib.StartInfo.WorkingDirectory = Application.StartupPath & "/temp/"
         startzlib.StartInfo.FileName = "zlibtool.exe"
         startzlib.StartInfo.Arguments = "dummy.bin -d"
         startzlib.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -482,7 +482,7 @@ Public Class Cinematic
         startzlib.Close()
 
         Dim startzlib1 As New Process()
-        startzlib1.StartInfo.WorkingDirectory = Application.StartupPath & ".\temp\"
+        startzlib1.StartInfo.WorkingDirectory = Application.StartupPath & "/temp/"
         startzlib1.StartInfo.FileName = "zlibtool.exe"
         startzlib1.StartInfo.Arguments = "dummy1.bin -d"
         startzlib1.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -605,7 +605,7 @@ Public Class Cinematic
             readBinary1.Close()
 
             Dim startzlib As New Process()
-            startzlib.StartInfo.WorkingDirectory = Application.StartupPath & ".\temp\"
+            startzlib.StartInfo.WorkingDirectory = Application.StartupPath & "/temp/"
             startzlib.StartInfo.FileName = "zlibtool.exe"
             ' Without -d the tool deflates dummy.bin.unzlib into dummy.bin.unzlib.zlib, which is
             ' the file renamed below.
@@ -617,12 +617,12 @@ Public Class Cinematic
 
             ' The old compressed dummy.bin has to be deleted first, because RenameFile throws if a
             ' file with the target name already exists.
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy.bin")
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy.bin.unzlib")
-            My.Computer.FileSystem.RenameFile(Application.StartupPath & "./temp/dummy.bin.unzlib.zlib", "dummy.bin")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy.bin")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy.bin.unzlib")
+            My.Computer.FileSystem.RenameFile(Application.StartupPath & "/temp/dummy.bin.unzlib.zlib", "dummy.bin")
 
             Dim startzlib1 As New Process()
-            startzlib1.StartInfo.WorkingDirectory = Application.StartupPath & ".\temp\"
+            startzlib1.StartInfo.WorkingDirectory = Application.StartupPath & "/temp/"
             startzlib1.StartInfo.FileName = "zlibtool.exe"
             startzlib1.StartInfo.Arguments = "dummy1.bin.unzlib"
             startzlib1.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -630,9 +630,9 @@ Public Class Cinematic
             startzlib1.WaitForExit()
             startzlib1.Close()
 
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy1.bin")
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy1.bin.unzlib")
-            My.Computer.FileSystem.RenameFile(Application.StartupPath & "./temp/dummy1.bin.unzlib.zlib", "dummy1.bin")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy1.bin")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy1.bin.unzlib")
+            My.Computer.FileSystem.RenameFile(Application.StartupPath & "/temp/dummy1.bin.unzlib.zlib", "dummy1.bin")
 
             kompletniOF = System.IO.File.ReadAllBytes(Application.StartupPath & "\temp\dummy.bin")
             ' FileMode.Open does not truncate, so exactly as many bytes change as the repacked
@@ -666,7 +666,7 @@ Public Class Cinematic
             readBinary1.Close()
 
             Dim startzlib As New Process()
-            startzlib.StartInfo.WorkingDirectory = Application.StartupPath & ".\temp\"
+            startzlib.StartInfo.WorkingDirectory = Application.StartupPath & "/temp/"
             startzlib.StartInfo.FileName = "zlibtool.exe"
             startzlib.StartInfo.Arguments = "dummy.bin.unzlib"
             startzlib.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -674,12 +674,12 @@ Public Class Cinematic
             startzlib.WaitForExit()
             startzlib.Close()
 
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy.bin")
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy.bin.unzlib")
-            My.Computer.FileSystem.RenameFile(Application.StartupPath & "./temp/dummy.bin.unzlib.zlib", "dummy.bin")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy.bin")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy.bin.unzlib")
+            My.Computer.FileSystem.RenameFile(Application.StartupPath & "/temp/dummy.bin.unzlib.zlib", "dummy.bin")
 
             Dim startzlib1 As New Process()
-            startzlib1.StartInfo.WorkingDirectory = Application.StartupPath & ".\temp\"
+            startzlib1.StartInfo.WorkingDirectory = Application.StartupPath & "/temp/"
             startzlib1.StartInfo.FileName = "zlibtool.exe"
             startzlib1.StartInfo.Arguments = "dummy1.bin.unzlib"
             startzlib1.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -687,9 +687,9 @@ Public Class Cinematic
             startzlib1.WaitForExit()
             startzlib1.Close()
 
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy1.bin")
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy1.bin.unzlib")
-            My.Computer.FileSystem.RenameFile(Application.StartupPath & "./temp/dummy1.bin.unzlib.zlib", "dummy1.bin")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy1.bin")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy1.bin.unzlib")
+            My.Computer.FileSystem.RenameFile(Application.StartupPath & "/temp/dummy1.bin.unzlib.zlib", "dummy1.bin")
 
             kompletniOF = System.IO.File.ReadAllBytes(Application.StartupPath & "\temp\dummy.bin")
             Dim readBinary2 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
@@ -707,14 +707,14 @@ Public Class Cinematic
 
         ' DeleteFile throws FileNotFoundException for any file that is not there. A throw skips
         ' the remaining deletions and the menu and message steps below.
-        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy.bin")
-        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy_relink_camera1.bin")
-        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy_relink_camera2.bin")
-        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/dummy1.bin")
-        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/_dummy.bin.unzlib")
-        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/_dummy1.bin.unzlib")
-        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/relink_camera1.bin")
-        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./temp/relink_camera2.bin")
+        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy.bin")
+        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy_relink_camera1.bin")
+        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy_relink_camera2.bin")
+        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/dummy1.bin")
+        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/_dummy.bin.unzlib")
+        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/_dummy1.bin.unzlib")
+        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/relink_camera1.bin")
+        My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/temp/relink_camera2.bin")
 
         ' After a save, both the open and save entries for unnamed_184.bin end disabled.
         Unnamed184bindt09imgToolStripMenuItem.Enabled = False

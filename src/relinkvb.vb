@@ -71,7 +71,7 @@ Public Class relinkvb
             System.Buffer.BlockCopy(relinkvb.dummy, Cinematic.ListBoxOffsetsCinematics2.Text + 224, _dummy1, 0, _dummy1.Length)
             System.IO.File.WriteAllBytes(Application.StartupPath + "\temp\_dummy1.bin", _dummy1)
             Dim proc As New Process
-            proc.StartInfo.WorkingDirectory = Application.StartupPath + ".\temp\"
+            proc.StartInfo.WorkingDirectory = Application.StartupPath + "/temp/"
             proc.StartInfo.FileName = "zlibtool.exe"
             proc.StartInfo.Arguments = "_dummy.bin -d"
             proc.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -80,7 +80,7 @@ Public Class relinkvb
             proc.WaitForExit()
             proc.Close()
             Dim proc1 As New Process
-            proc1.StartInfo.WorkingDirectory = Application.StartupPath + ".\temp\"
+            proc1.StartInfo.WorkingDirectory = Application.StartupPath + "/temp/"
             proc1.StartInfo.FileName = "zlibtool.exe"
             proc1.StartInfo.Arguments = "_dummy1.bin -d"
             proc1.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -115,7 +115,7 @@ Public Class relinkvb
             System.IO.File.WriteAllBytes(Application.StartupPath + "\temp\_dummy1.bin", _dummy1)
 
             Dim proc As New Process
-            proc.StartInfo.WorkingDirectory = Application.StartupPath + ".\temp\"
+            proc.StartInfo.WorkingDirectory = Application.StartupPath + "/temp/"
             proc.StartInfo.FileName = "zlibtool.exe"
             proc.StartInfo.Arguments = "_dummy.bin -d"
             proc.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -123,7 +123,7 @@ Public Class relinkvb
             proc.WaitForExit()
             proc.Close()
             Dim proc1 As New Process
-            proc1.StartInfo.WorkingDirectory = Application.StartupPath + ".\temp\"
+            proc1.StartInfo.WorkingDirectory = Application.StartupPath + "/temp/"
             proc1.StartInfo.FileName = "zlibtool.exe"
             proc1.StartInfo.Arguments = "_dummy1.bin -d"
             proc1.StartInfo.WindowStyle = ProcessWindowStyle.Normal
