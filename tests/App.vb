@@ -25,6 +25,7 @@ Friend Class App
         Next
         Dim thread As New Threading.Thread(
             Sub()
+                Dim program As New Global.Cinematic.My.MyApplication()
                 Dim start As New Timer With {.Interval = 200}
                 Dim watch As New Timer With {.Interval = 50}
                 AddHandler start.Tick, Sub()
@@ -35,13 +36,23 @@ Friend Class App
                                                failure = ex
                                            End Try
                                            watch.Stop()
-                                           If Application.OpenForms.Count > 0 Then Application.OpenForms(0).Close()
+                                           If Application.OpenForms.Count > 0 Then
+                                               Application.OpenForms(0).Close()
+                                           Else
+                                               ' The program ended itself from within a dialog, whose loop under
+                                               ' Mono took the quit that Application.Exit posts: post it again,
+                                               ' through a window that is still there.
+                                               Dim context As ApplicationContext = GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetField("context", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(program)
+                                               context.MainForm = New Form()
+                                               context.MainForm.Handle.ToString()
+                                               context.ExitThread()
+                                           End If
                                        End Sub
                 AddHandler watch.Tick, AddressOf Answer
                 start.Start()
                 watch.Start()
                 Try
-                    Call New Global.Cinematic.My.MyApplication().Run(New String() {})
+                    program.Run(New String() {})
                 Catch ex As Exception
                     failure = ex
                 End Try

@@ -1,0 +1,126 @@
+Public Class RelinkTests
+    Private Shared Function TempFile(ByVal name As String) As Byte()
+        Return IO.File.ReadAllBytes(Path.Combine(App.Temp, name))
+    End Function
+
+    ''' <summary>Opens a built unnamed_184.bin through the menu, as a user does.</summary>
+    Private Shared Sub Open(ByVal app As App, ByVal main As Global.Cinematic.Cinematic)
+        app.OpenFile = Data.Write(main)
+        main.Unnamed184bindt09imgToolStripMenuItem.PerformClick()
+    End Sub
+
+    ''' <summary>In the relink dialog: chooses a stadium and accepts.</summary>
+    Private Shared Function Accept(ByVal stadium As Integer) As Action(Of Form)
+        Return Sub(dialog)
+                   DirectCast(dialog, Global.Cinematic.relinkvb).ComboBoxStadiums.SelectedIndex = stadium
+                   App.Click(dialog, "accept ...")
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub ClickOnARowUnpacksItsCameraRangesAndOpensTheRelinkDialog()
+        Dim app As New App()
+        Dim label As String = Nothing, chosen As String = Nothing
+        app.OnDialog = Sub(dialog)
+                           Dim relink As Global.Cinematic.relinkvb = dialog
+                           label = relink.Label1.Text
+                           chosen = relink.ComboBoxStadiums.Text
+                           dialog.Close()
+                       End Sub
+        app.Run(Sub(main)
+                    Open(app, main)
+                    App.ClickRow(main.ListViewCinematicExibition, 5)
+                    Assert.Equal(Data.Range(Data.Block(5, 1)), TempFile("relink_camera1.bin"))
+                    Assert.Equal(Data.Range(Data.Block(5, 2)), TempFile("relink_camera2.bin"))
+                    Assert.Equal(main.ListViewCinematicExibition.Items(5).Text, label)
+                End Sub)
+        Assert.Equal("CAMP NOU", chosen)
+        Assert.Equal("Relink Cinematic", app.Shown.Last())
+    End Sub
+
+    <Fact>
+    Public Sub RowZeroIsPinnedToGiuseppeMeazza()
+        Dim app As New App()
+        Dim chosen As Integer = -1, enabled As Boolean = True
+        app.OnDialog = Sub(dialog)
+                           Dim relink As Global.Cinematic.relinkvb = dialog
+                           chosen = relink.ComboBoxStadiums.SelectedIndex
+                           enabled = relink.ComboBoxStadiums.Enabled
+                           dialog.Close()
+                       End Sub
+        app.Run(Sub(main)
+                    Open(app, main)
+                    App.ClickRow(main.ListViewCinematicExibition, 0)
+                End Sub)
+        Assert.Equal({"open unnamed_184.bin", "only linkable with Giuseppe Meazza Stadium", "only linkable with San Siro Stadium", "Relink Cinematic"}, app.Shown)
+        Assert.Equal(27, chosen)
+        Assert.False(enabled)
+    End Sub
+
+    <Fact>
+    Public Sub BurgStadiumIsNotLinkable()
+        Dim app As New App()
+        app.Run(Sub(main)
+                    Open(app, main)
+                    App.ClickRow(main.ListViewCinematicExibition, 17)
+                End Sub)
+        Assert.Equal({"open unnamed_184.bin", "not linkable ..."}, app.Shown)
+    End Sub
+
+    <Fact>
+    Public Sub AcceptTakesTheChosenStadiumsCameraRanges()
+        Dim app As New App()
+        app.OnDialog = Accept(9)
+        app.Run(Sub(main)
+                    Open(app, main)
+                    App.ClickRow(main.ListViewCinematicExibition, 5)
+                    Assert.Equal(Data.Range(Data.Block(9, 1)), TempFile("relink_camera1.bin"))
+                    Assert.Equal(Data.Range(Data.Block(9, 2)), TempFile("relink_camera2.bin"))
+                    For Each name As String In {"_dummy.bin", "_dummy1.bin", "_dummy_relink_camera1.bin", "_dummy_relink_camera2.bin", "_relink_camera1.bin", "_relink_camera2.bin"}
+                        Assert.False(IO.File.Exists(Path.Combine(App.Temp, name)), name)
+                    Next
+                    Assert.False(main.ListViewCinematicExibition.Enabled)
+                End Sub)
+        Assert.Equal("Stadium relinked ..." & vbLf & "please save unnamed_184.bin", app.Shown.Last())
+    End Sub
+
+    <Fact>
+    Public Sub CloseInTheRelinkDialogEndsTheApplication()
+        Dim app As New App()
+        app.OnDialog = Sub(dialog) App.Click(dialog, "close ...")
+        app.Run(Sub(main)
+                    Open(app, main)
+                    App.ClickRow(main.ListViewCinematicExibition, 5)
+                    Assert.False(main.ListViewCinematicExibition.Enabled)
+                    Assert.Empty(Application.OpenForms)
+                End Sub)
+        Assert.Equal("Please restart Tool ...", app.Shown.Last())
+    End Sub
+
+    <Theory>
+    <InlineData(5, 9, 240)>
+    <InlineData(0, 27, 224)>
+    Public Sub SaveWritesTheRelinkedBlocksBack(ByVal row As Integer, ByVal stadium As Integer, ByVal slot As Integer)
+        Dim app As New App()
+        app.OnDialog = Accept(stadium)
+        app.Run(Sub(main)
+                    Open(app, main)
+                    Dim before() As Byte = IO.File.ReadAllBytes(app.OpenFile)
+                    App.ClickRow(main.ListViewCinematicExibition, row)
+                    main.Unnamed184bindt09imgToolStripMenuItem1.PerformClick()
+                    Dim after() As Byte = IO.File.ReadAllBytes(app.OpenFile)
+                    Dim at As Integer = Data.Offset(main, row)
+                    For camera As Integer = 1 To 2
+                        Dim expected() As Byte = Data.Block(row, camera)
+                        Data.Range(Data.Block(stadium, camera)).CopyTo(expected, 144)
+                        Assert.Equal(expected, Data.Inflate(after, at + (camera - 1) * slot))
+                    Next
+                    Assert.Equal(before.Take(at), after.Take(at))
+                    Assert.Equal(before.Skip(at + slot + 240), after.Skip(at + slot + 240))
+                    Assert.Equal({"zlibtool.exe"}, Directory.GetFiles(App.Temp).Select(Function(f) Path.GetFileName(f)))
+                    Assert.False(main.Unnamed184bindt09imgToolStripMenuItem.Enabled)
+                    Assert.False(main.Unnamed184bindt09imgToolStripMenuItem1.Enabled)
+                End Sub)
+        Assert.Equal("unnamed_184.bin saved ...", app.Shown.Last())
+    End Sub
+End Class
