@@ -28,25 +28,23 @@ Friend Class App
                 Dim program As New Global.Cinematic.My.MyApplication()
                 Dim start As New Timer With {.Interval = 200}
                 Dim watch As New Timer With {.Interval = 50}
+                ' The script runs as a message of the main loop, the way a user's click does.
                 AddHandler start.Tick, Sub()
                                            start.Stop()
-                                           Try
-                                               script(Global.Cinematic.My.MyProject.Forms.Cinematic)
-                                           Catch ex As Exception
-                                               failure = ex
-                                           End Try
-                                           watch.Stop()
-                                           If Application.OpenForms.Count > 0 Then
-                                               Application.OpenForms(0).Close()
-                                           Else
-                                               ' The program ended itself from within a dialog, whose loop under
-                                               ' Mono took the quit that Application.Exit posts: post it again,
-                                               ' through a window that is still there.
-                                               Dim context As ApplicationContext = GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetField("context", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(program)
-                                               context.MainForm = New Form()
-                                               context.MainForm.Handle.ToString()
-                                               context.ExitThread()
-                                           End If
+                                           Dim main As Global.Cinematic.Cinematic = Global.Cinematic.My.MyProject.Forms.Cinematic
+                                           main.BeginInvoke(New Action(Sub()
+                                                                           Try
+                                                                               script(main)
+                                                                           Catch ex As Exception
+                                                                               failure = ex
+                                                                           End Try
+                                                                           watch.Stop()
+                                                                           If Application.OpenForms.Count > 0 Then
+                                                                               Application.OpenForms(0).Close()
+                                                                           Else
+                                                                               EndLoop(program)
+                                                                           End If
+                                                                       End Sub))
                                        End Sub
                 AddHandler watch.Tick, AddressOf Answer
                 start.Start()
@@ -61,6 +59,18 @@ Friend Class App
         thread.Start()
         Assert.True(thread.Join(120000), "the program did not end")
         If failure IsNot Nothing Then Throw New Exception("the test failed on the UI thread", failure)
+    End Sub
+
+    ''' <summary>
+    ''' Where the program has ended itself from within a dialog, driven from here Mono's dialog loop
+    ''' may take the quit that Application.Exit posts (by hand the program ends): this posts it again,
+    ''' through a window that is still there, so that the main loop ends too.
+    ''' </summary>
+    Private Shared Sub EndLoop(ByVal program As Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase)
+        Dim context As ApplicationContext = GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetField("context", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(program)
+        context.MainForm = New Form()
+        context.MainForm.Handle.ToString()
+        context.ExitThread()
     End Sub
 
     ''' <summary>Answers the newest visible dialog, once, outside the timer's tick.</summary>

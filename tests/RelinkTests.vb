@@ -38,8 +38,10 @@ Public Class RelinkTests
         Assert.Equal("Relink Cinematic", app.Shown.Last())
     End Sub
 
-    <Fact>
-    Public Sub RowZeroIsPinnedToGiuseppeMeazza()
+    <Theory>
+    <InlineData(0, 27, "only linkable with Giuseppe Meazza Stadium", "only linkable with San Siro Stadium")>
+    <InlineData(27, 0, "only linkable with San Siro Stadium", "only linkable with Giuseppe Meazza Stadium")>
+    Public Sub SanSiroAndGiuseppeMeazzaArePinnedToEachOther(ByVal row As Integer, ByVal pinned As Integer, ByVal first As String, ByVal second As String)
         Dim app As New App()
         Dim chosen As Integer = -1, enabled As Boolean = True
         app.OnDialog = Sub(dialog)
@@ -50,10 +52,10 @@ Public Class RelinkTests
                        End Sub
         app.Run(Sub(main)
                     Open(app, main)
-                    App.ClickRow(main.ListViewCinematicExibition, 0)
+                    App.ClickRow(main.ListViewCinematicExibition, row)
                 End Sub)
-        Assert.Equal({"open unnamed_184.bin", "only linkable with Giuseppe Meazza Stadium", "only linkable with San Siro Stadium", "Relink Cinematic"}, app.Shown)
-        Assert.Equal(27, chosen)
+        Assert.Equal({"open unnamed_184.bin", first, second, "Relink Cinematic"}, app.Shown)
+        Assert.Equal(pinned, chosen)
         Assert.False(enabled)
     End Sub
 
