@@ -1,5 +1,3 @@
-Imports System.IO.Compression
-
 ''' <summary>
 ''' Builds an unnamed_184.bin at run time: at each offset of the program's offset list, two zlib
 ''' blocks that inflate to 1280 bytes each, different for each stadium and camera.
