@@ -109,6 +109,12 @@ Friend Class App
         End Try
     End Sub
 
+    ''' <summary>Opens a built unnamed_184.bin through the menu, as a user does.</summary>
+    Public Sub Open(ByVal main As Global.Cinematic.Cinematic)
+        OpenFile = Data.Write(main)
+        main.Unnamed184bindt09imgToolStripMenuItem.PerformClick()
+    End Sub
+
     Public Shared Sub Click(ByVal form As Form, ByVal text As String)
         Find(Of Button)(form, Function(b) b.Text = text).PerformClick()
     End Sub

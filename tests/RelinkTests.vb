@@ -3,12 +3,6 @@ Public Class RelinkTests
         Return IO.File.ReadAllBytes(Path.Combine(App.Temp, name))
     End Function
 
-    ''' <summary>Opens a built unnamed_184.bin through the menu, as a user does.</summary>
-    Private Shared Sub Open(ByVal app As App, ByVal main As Global.Cinematic.Cinematic)
-        app.OpenFile = Data.Write(main)
-        main.Unnamed184bindt09imgToolStripMenuItem.PerformClick()
-    End Sub
-
     ''' <summary>In the relink dialog: chooses a stadium and accepts.</summary>
     Private Shared Function Accept(ByVal stadium As Integer) As Action(Of Form)
         Return Sub(dialog)
@@ -28,7 +22,7 @@ Public Class RelinkTests
                            dialog.Close()
                        End Sub
         app.Run(Sub(main)
-                    Open(app, main)
+                    app.Open(main)
                     App.ClickRow(main.ListViewCinematicExibition, 5)
                     Assert.Equal(Data.Range(Data.Block(5, 1)), TempFile("relink_camera1.bin"))
                     Assert.Equal(Data.Range(Data.Block(5, 2)), TempFile("relink_camera2.bin"))
@@ -51,7 +45,7 @@ Public Class RelinkTests
                            dialog.Close()
                        End Sub
         app.Run(Sub(main)
-                    Open(app, main)
+                    app.Open(main)
                     App.ClickRow(main.ListViewCinematicExibition, row)
                 End Sub)
         Assert.Equal({"open unnamed_184.bin", first, second, "Relink Cinematic"}, app.Shown)
@@ -63,7 +57,7 @@ Public Class RelinkTests
     Public Sub BurgStadiumIsNotLinkable()
         Dim app As New App()
         app.Run(Sub(main)
-                    Open(app, main)
+                    app.Open(main)
                     App.ClickRow(main.ListViewCinematicExibition, 17)
                 End Sub)
         Assert.Equal({"open unnamed_184.bin", "not linkable ..."}, app.Shown)
@@ -74,7 +68,7 @@ Public Class RelinkTests
         Dim app As New App()
         app.OnDialog = Accept(9)
         app.Run(Sub(main)
-                    Open(app, main)
+                    app.Open(main)
                     App.ClickRow(main.ListViewCinematicExibition, 5)
                     Assert.Equal(Data.Range(Data.Block(9, 1)), TempFile("relink_camera1.bin"))
                     Assert.Equal(Data.Range(Data.Block(9, 2)), TempFile("relink_camera2.bin"))
@@ -91,7 +85,7 @@ Public Class RelinkTests
         Dim app As New App()
         app.OnDialog = Sub(dialog) App.Click(dialog, "close ...")
         app.Run(Sub(main)
-                    Open(app, main)
+                    app.Open(main)
                     App.ClickRow(main.ListViewCinematicExibition, 5)
                     Assert.False(main.ListViewCinematicExibition.Enabled)
                     Assert.Empty(Application.OpenForms)
@@ -106,7 +100,7 @@ Public Class RelinkTests
         Dim app As New App()
         app.OnDialog = Accept(stadium)
         app.Run(Sub(main)
-                    Open(app, main)
+                    app.Open(main)
                     Dim before() As Byte = IO.File.ReadAllBytes(app.OpenFile)
                     App.ClickRow(main.ListViewCinematicExibition, row)
                     main.Unnamed184bindt09imgToolStripMenuItem1.PerformClick()
