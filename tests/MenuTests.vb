@@ -24,6 +24,16 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub SiteLinkLeavesTheProgramOpen()
+        Dim app As New App()
+        app.Run(Sub(main)
+                    main.ToolStripStatusLabel2.PerformClick()
+                    Assert.Same(main, Application.OpenForms(0))
+                    Assert.True(main.Visible)
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CloseEndsTheApplication()
         Dim app As New App()
         app.Run(Sub(main)
