@@ -562,13 +562,12 @@ Public Class Cinematic
 
                 End With
             Next
-        End If
 
-        ' These lines run whether or not a file was chosen in the dialog.
-        Unnamed184bindt09imgToolStripMenuItem.Enabled = False
-        Unnamed184bindt09imgToolStripMenuItem1.Enabled = True
-        BackupToolStripMenuItem.Enabled = True
-        Label1.Text = "unnamed_184.bin (dt09.img) " & "loaded ...."
+            Unnamed184bindt09imgToolStripMenuItem.Enabled = False
+            Unnamed184bindt09imgToolStripMenuItem1.Enabled = True
+            BackupToolStripMenuItem.Enabled = True
+            Label1.Text = "unnamed_184.bin (dt09.img) " & "loaded ...."
+        End If
 
     End Sub
 
@@ -635,18 +634,19 @@ Public Class Cinematic
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "/temp/dummy1.bin.unzlib.zlib", "dummy1.bin")
 
             kompletniOF = System.IO.File.ReadAllBytes(Application.StartupPath & "\temp\dummy.bin")
-            ' FileMode.Open does not truncate, so exactly as many bytes change as the repacked
-            ' block holds. A block longer than its 224- or 240-byte slot runs into the bytes that
-            ' follow. A shorter one leaves the old tail of the slot in the file.
+            kompletniOF2 = System.IO.File.ReadAllBytes(Application.StartupPath & "\temp\dummy1.bin")
+            ' FileMode.Open does not truncate, so each repacked block is padded with zeros to its
+            ' 224- or 240-byte slot, and the save stops before writing if one is longer.
+            If kompletniOF.Length > 224 Or kompletniOF2.Length > 240 Then Unnamed184bindt09imgToolStripMenuItem1.Enabled = False : MsgBox("camera data too long for its slot ..." & vbLf & "unnamed_184.bin not saved") : Exit Sub
+            ReDim Preserve kompletniOF(223)
+            ReDim Preserve kompletniOF2(239)
             Dim readBinary2 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             readBinary2.BaseStream.Position = ListBoxOffsetsCinematics.Text
             readBinary2.Write(kompletniOF)
             readBinary2.Close()
 
-            kompletniOF2 = System.IO.File.ReadAllBytes(Application.StartupPath & "\temp\dummy1.bin")
             Dim readBinary3 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            ' The same rule applies to the second slot, which starts 224 bytes after the entry
-            ' offset in this branch.
+            ' The second slot starts 224 bytes after the entry offset in this branch.
             readBinary3.BaseStream.Position = ListBoxOffsetsCinematics.Text + 224
             readBinary3.Write(kompletniOF2)
             readBinary3.Close()
@@ -692,12 +692,17 @@ Public Class Cinematic
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "/temp/dummy1.bin.unzlib.zlib", "dummy1.bin")
 
             kompletniOF = System.IO.File.ReadAllBytes(Application.StartupPath & "\temp\dummy.bin")
+            kompletniOF2 = System.IO.File.ReadAllBytes(Application.StartupPath & "\temp\dummy1.bin")
+            ' Entries lie as little as 464 bytes apart, so after the 240-byte first slot 224 bytes
+            ' are left for the second block.
+            If kompletniOF.Length > 240 Or kompletniOF2.Length > 224 Then Unnamed184bindt09imgToolStripMenuItem1.Enabled = False : MsgBox("camera data too long for its slot ..." & vbLf & "unnamed_184.bin not saved") : Exit Sub
+            ReDim Preserve kompletniOF(239)
+            ReDim Preserve kompletniOF2(223)
             Dim readBinary2 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             readBinary2.BaseStream.Position = ListBoxOffsetsCinematics.Text
             readBinary2.Write(kompletniOF)
             readBinary2.Close()
 
-            kompletniOF2 = System.IO.File.ReadAllBytes(Application.StartupPath & "\temp\dummy1.bin")
             Dim readBinary3 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             readBinary3.BaseStream.Position = ListBoxOffsetsCinematics.Text + 240
             readBinary3.Write(kompletniOF2)
@@ -813,13 +818,13 @@ Public Class Cinematic
 
                 End With
             Next
-        End If
 
-        Unnamed187bindt09imgToolStripMenuItem.Enabled = False
-        ' Unnamed187imgdt09imgToolStripMenuItem is the save entry for this file.
-        Unnamed187imgdt09imgToolStripMenuItem.Enabled = True
-        BackupToolStripMenuItem.Enabled = True
-        Label1.Text = "unnamed_187.bin (dt09.img) " & "loaded ...."
+            Unnamed187bindt09imgToolStripMenuItem.Enabled = False
+            ' Unnamed187imgdt09imgToolStripMenuItem is the save entry for this file.
+            Unnamed187imgdt09imgToolStripMenuItem.Enabled = True
+            BackupToolStripMenuItem.Enabled = True
+            Label1.Text = "unnamed_187.bin (dt09.img) " & "loaded ...."
+        End If
 
     End Sub
 
@@ -880,12 +885,12 @@ Public Class Cinematic
 
                 End With
             Next
-        End If
 
-        Unnamed188bindt09imgToolStripMenuItem.Enabled = False
-        Unnamed188bindt09imgToolStripMenuItem1.Enabled = True
-        BackupToolStripMenuItem.Enabled = True
-        Label1.Text = "unnamed_188.bin (dt09.img) " & "loaded ...."
+            Unnamed188bindt09imgToolStripMenuItem.Enabled = False
+            Unnamed188bindt09imgToolStripMenuItem1.Enabled = True
+            BackupToolStripMenuItem.Enabled = True
+            Label1.Text = "unnamed_188.bin (dt09.img) " & "loaded ...."
+        End If
 
     End Sub
 
@@ -946,12 +951,12 @@ Public Class Cinematic
 
                 End With
             Next
-        End If
 
-        Unnamed189bindt09imgToolStripMenuItem.Enabled = False
-        Unnamed189bindt09imgToolStripMenuItem1.Enabled = True
-        BackupToolStripMenuItem.Enabled = True
-        Label1.Text = "unnamed_189.bin (dt09.img) " & "loaded ...."
+            Unnamed189bindt09imgToolStripMenuItem.Enabled = False
+            Unnamed189bindt09imgToolStripMenuItem1.Enabled = True
+            BackupToolStripMenuItem.Enabled = True
+            Label1.Text = "unnamed_189.bin (dt09.img) " & "loaded ...."
+        End If
 
     End Sub
 
@@ -1012,14 +1017,14 @@ Public Class Cinematic
 
                 End With
             Next
-        End If
 
-        Unnamed190bindt09imToolStripMenuItem.Enabled = False
-        ' The names cross over here. Unnamed190bindt09imgToolStripMenuItem is the save entry, and
-        ' Unnamed190bindt09imToolStripMenuItem is the open entry.
-        Unnamed190bindt09imgToolStripMenuItem.Enabled = True
-        BackupToolStripMenuItem.Enabled = True
-        Label1.Text = "unnamed_190.bin (dt09.img) " & "loaded ...."
+            Unnamed190bindt09imToolStripMenuItem.Enabled = False
+            ' The names cross over here. Unnamed190bindt09imgToolStripMenuItem is the save entry, and
+            ' Unnamed190bindt09imToolStripMenuItem is the open entry.
+            Unnamed190bindt09imgToolStripMenuItem.Enabled = True
+            BackupToolStripMenuItem.Enabled = True
+            Label1.Text = "unnamed_190.bin (dt09.img) " & "loaded ...."
+        End If
 
     End Sub
 

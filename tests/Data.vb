@@ -22,11 +22,11 @@ Friend Module Data
         Return CInt(main.ListBoxOffsetsCinematics.Items(n))
     End Function
 
-    ''' <summary>The inflated camera block of a stadium: runs of 64 equal bytes.</summary>
+    ''' <summary>The inflated camera block of a stadium: runs of equal bytes, longer for a later stadium.</summary>
     Public Function Block(ByVal stadium As Integer, ByVal camera As Integer) As Byte()
         Dim data(1279) As Byte
         For i As Integer = 0 To data.Length - 1
-            data(i) = CByte((stadium * 2 + camera + i \ 64) Mod 256)
+            data(i) = CByte((stadium * 2 + camera + i \ (32 + stadium)) Mod 256)
         Next
         Return data
     End Function
@@ -36,7 +36,7 @@ Friend Module Data
         Return block.Skip(144).Take(1072).ToArray()
     End Function
 
-    Private Function Zlib(ByVal data() As Byte) As Byte()
+    Public Function Zlib(ByVal data() As Byte) As Byte()
         Dim output As New MemoryStream()
         output.Write(New Byte() {&H78, &H9C}, 0, 2)
         Using deflate As New DeflateStream(output, CompressionMode.Compress, True)

@@ -105,18 +105,49 @@ Public Class RelinkTests
                     App.ClickRow(main.ListViewCinematicExibition, row)
                     main.Unnamed184bindt09imgToolStripMenuItem1.PerformClick()
                     Dim after() As Byte = IO.File.ReadAllBytes(app.OpenFile)
-                    Dim at As Integer = Data.Offset(main, row)
+                    Dim at As Integer = Data.Offset(main, row), entry(463) As Byte
                     For camera As Integer = 1 To 2
                         Dim expected() As Byte = Data.Block(row, camera)
                         Data.Range(Data.Block(stadium, camera)).CopyTo(expected, 144)
                         Assert.Equal(expected, Data.Inflate(after, at + (camera - 1) * slot))
+                        Data.Zlib(expected).CopyTo(entry, (camera - 1) * slot)
                     Next
+                    ' Each block fills its slot with zeros, also where it packs shorter than the old one.
+                    Assert.Equal(entry, after.Skip(at).Take(464))
                     Assert.Equal(before.Take(at), after.Take(at))
-                    Assert.Equal(before.Skip(at + slot + 240), after.Skip(at + slot + 240))
+                    Assert.Equal(before.Skip(at + 464), after.Skip(at + 464))
                     Assert.Equal({"zlibtool.exe"}, Directory.GetFiles(App.Temp).Select(Function(f) Path.GetFileName(f)))
                     Assert.False(main.Unnamed184bindt09imgToolStripMenuItem.Enabled)
                     Assert.False(main.Unnamed184bindt09imgToolStripMenuItem1.Enabled)
                 End Sub)
         Assert.Equal("unnamed_184.bin saved ...", app.Shown.Last())
+    End Sub
+
+    <Fact>
+    Public Sub SaveStopsWhenARelinkedBlockOutgrowsItsSlot()
+        Dim app As New App()
+        app.OnDialog = Accept(9)
+        app.Run(Sub(main)
+                    app.Open(main)
+                    ' Row 5 keeps 100 mixed bytes before the range and stadium 9 brings 100 in it:
+                    ' each packs into 224 bytes alone, the relinked second block does not.
+                    Dim file() As Byte = IO.File.ReadAllBytes(app.OpenFile), random As New Random(1)
+                    For Each n As Integer In {5, 9}
+                        Dim block() As Byte = Data.Block(n, 2)
+                        For i As Integer = If(n = 5, 0, 144) To If(n = 5, 99, 243)
+                            block(i) = CByte(random.Next(256))
+                        Next
+                        Dim packed() As Byte = Data.Zlib(block)
+                        Assert.InRange(packed.Length, 1, 224)
+                        Array.Clear(file, Data.Offset(main, n) + 240, 224)
+                        packed.CopyTo(file, Data.Offset(main, n) + 240)
+                    Next
+                    IO.File.WriteAllBytes(app.OpenFile, file)
+                    App.ClickRow(main.ListViewCinematicExibition, 5)
+                    main.Unnamed184bindt09imgToolStripMenuItem1.PerformClick()
+                    Assert.Equal(file, IO.File.ReadAllBytes(app.OpenFile))
+                    Assert.False(main.Unnamed184bindt09imgToolStripMenuItem1.Enabled)
+                End Sub)
+        Assert.Equal("camera data too long for its slot ..." & vbLf & "unnamed_184.bin not saved", app.Shown.Last())
     End Sub
 End Class
