@@ -21,7 +21,7 @@ Public Class Cinematic
     ''' Cuts the camera range out of both inflated blocks into relink_camera1.bin and
     ''' relink_camera2.bin.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEntpackenRelink.Click
+    Private Sub ButtonEntpackenRelink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEntpackenRelink.Click
 
         ' CopyFile with True overwrites copies left from a previous entry. It throws
         ' FileNotFoundException if the tool produced no .unzlib file.
@@ -42,7 +42,7 @@ Public Class Cinematic
         System.IO.File.WriteAllBytes(Application.StartupPath & "\temp\relink_camera2.bin", Ziel1)
     End Sub
 
-    Private Sub ListViewCinematic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewCinematicExibition.Click
+    Private Sub ListViewCinematicExibition_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListViewCinematicExibition.Click
 
         ' unnamed_184.bin Exibition cinematics
 
@@ -459,7 +459,7 @@ Public Class Cinematic
     ''' <summary>
     ''' Same steps as the 224 variant, for entries stored as two 240-byte blocks.
     ''' </summary>
-    Private Sub Buttonenpacken240_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEntpacken240.Click
+    Private Sub ButtonEntpacken240_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEntpacken240.Click
 
         kompletniOF = System.IO.File.ReadAllBytes(TextBoxPfad.Text)
         ' Both blocks are 240 bytes, so an entry spans 480 bytes. For example, 1234496 + 480 =
