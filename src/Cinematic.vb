@@ -592,16 +592,16 @@ Public Class Cinematic
             ' FileMode.Open neither creates nor truncates. Only the 1072 bytes at position 144
             ' change, and the rest of the inflated block stays as unpacked. The file must still
             ' exist from the unpack step.
-            Dim readBinary As New BinaryWriter(File.Open(Application.StartupPath & "\temp\dummy.bin.unzlib", FileMode.Open))
-            readBinary.BaseStream.Position = 144
-            readBinary.Write(relink)
-            readBinary.Close()
+            Dim writeBinary As New BinaryWriter(File.Open(Application.StartupPath & "\temp\dummy.bin.unzlib", FileMode.Open))
+            writeBinary.BaseStream.Position = 144
+            writeBinary.Write(relink)
+            writeBinary.Close()
 
             relink1 = File.ReadAllBytes(Application.StartupPath & "\temp\relink_camera2.bin")
-            Dim readBinary1 As New BinaryWriter(File.Open(Application.StartupPath & "\temp\dummy1.bin.unzlib", FileMode.Open))
-            readBinary1.BaseStream.Position = 144
-            readBinary1.Write(relink1)
-            readBinary1.Close()
+            Dim writeBinary1 As New BinaryWriter(File.Open(Application.StartupPath & "\temp\dummy1.bin.unzlib", FileMode.Open))
+            writeBinary1.BaseStream.Position = 144
+            writeBinary1.Write(relink1)
+            writeBinary1.Close()
 
             Dim startzlib As New Process()
             startzlib.StartInfo.WorkingDirectory = Application.StartupPath & "/temp/"
@@ -640,30 +640,30 @@ Public Class Cinematic
             If kompletniOF.Length > 224 Or kompletniOF2.Length > 240 Then Unnamed184bindt09imgToolStripMenuItem1.Enabled = False : MsgBox("camera data too long for its slot ..." & vbLf & "unnamed_184.bin not saved") : Exit Sub
             ReDim Preserve kompletniOF(223)
             ReDim Preserve kompletniOF2(239)
-            Dim readBinary2 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            readBinary2.BaseStream.Position = ListBoxOffsetsCinematics.Text
-            readBinary2.Write(kompletniOF)
-            readBinary2.Close()
+            Dim writeBinary2 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            writeBinary2.BaseStream.Position = ListBoxOffsetsCinematics.Text
+            writeBinary2.Write(kompletniOF)
+            writeBinary2.Close()
 
-            Dim readBinary3 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            Dim writeBinary3 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
             ' The second slot starts 224 bytes after the entry offset in this branch.
-            readBinary3.BaseStream.Position = ListBoxOffsetsCinematics.Text + 224
-            readBinary3.Write(kompletniOF2)
-            readBinary3.Close()
+            writeBinary3.BaseStream.Position = ListBoxOffsetsCinematics.Text + 224
+            writeBinary3.Write(kompletniOF2)
+            writeBinary3.Close()
 
         Else
 
             relink = File.ReadAllBytes(Application.StartupPath & "\temp\relink_camera1.bin")
-            Dim readBinary As New BinaryWriter(File.Open(Application.StartupPath & "\temp\dummy.bin.unzlib", FileMode.Open))
-            readBinary.BaseStream.Position = 144
-            readBinary.Write(relink)
-            readBinary.Close()
+            Dim writeBinary As New BinaryWriter(File.Open(Application.StartupPath & "\temp\dummy.bin.unzlib", FileMode.Open))
+            writeBinary.BaseStream.Position = 144
+            writeBinary.Write(relink)
+            writeBinary.Close()
 
             relink1 = File.ReadAllBytes(Application.StartupPath & "\temp\relink_camera2.bin")
-            Dim readBinary1 As New BinaryWriter(File.Open(Application.StartupPath & "\temp\dummy1.bin.unzlib", FileMode.Open))
-            readBinary1.BaseStream.Position = 144
-            readBinary1.Write(relink1)
-            readBinary1.Close()
+            Dim writeBinary1 As New BinaryWriter(File.Open(Application.StartupPath & "\temp\dummy1.bin.unzlib", FileMode.Open))
+            writeBinary1.BaseStream.Position = 144
+            writeBinary1.Write(relink1)
+            writeBinary1.Close()
 
             Dim startzlib As New Process()
             startzlib.StartInfo.WorkingDirectory = Application.StartupPath & "/temp/"
@@ -698,15 +698,15 @@ Public Class Cinematic
             If kompletniOF.Length > 240 Or kompletniOF2.Length > 224 Then Unnamed184bindt09imgToolStripMenuItem1.Enabled = False : MsgBox("camera data too long for its slot ..." & vbLf & "unnamed_184.bin not saved") : Exit Sub
             ReDim Preserve kompletniOF(239)
             ReDim Preserve kompletniOF2(223)
-            Dim readBinary2 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            readBinary2.BaseStream.Position = ListBoxOffsetsCinematics.Text
-            readBinary2.Write(kompletniOF)
-            readBinary2.Close()
+            Dim writeBinary2 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            writeBinary2.BaseStream.Position = ListBoxOffsetsCinematics.Text
+            writeBinary2.Write(kompletniOF)
+            writeBinary2.Close()
 
-            Dim readBinary3 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
-            readBinary3.BaseStream.Position = ListBoxOffsetsCinematics.Text + 240
-            readBinary3.Write(kompletniOF2)
-            readBinary3.Close()
+            Dim writeBinary3 As New BinaryWriter(File.Open(TextBoxPfad.Text, FileMode.Open))
+            writeBinary3.BaseStream.Position = ListBoxOffsetsCinematics.Text + 240
+            writeBinary3.Write(kompletniOF2)
+            writeBinary3.Close()
 
         End If
 
