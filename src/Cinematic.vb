@@ -554,11 +554,11 @@ Public Class Cinematic
                         And Me.ListBoxCameraType.SelectedIndex = Me.ListBoxCameraType.SelectedIndex _
                         And Me.ListBoxOBJ.SelectedIndex = Me.ListBoxOBJ.SelectedIndex
                     lvi = .Add(Me.ListBoxStadium.Text)
-                    lvi.SubItems.Add(CStr(Me.ListBoxOBJ.Text))
-                    lvi.SubItems.Add(CStr(Me.ListBoxCameraType.Text))
+                    lvi.SubItems.Add(Me.ListBoxOBJ.Text)
+                    lvi.SubItems.Add(Me.ListBoxCameraType.Text)
 
                     ' Each stadium name is also appended to relinkvb's combo box, once per load.
-                    relinkvb.ComboBoxStadiums.Items.Add(CStr(ListBoxStadium.Text))
+                    relinkvb.ComboBoxStadiums.Items.Add(ListBoxStadium.Text)
 
                 End With
             Next
@@ -811,10 +811,10 @@ Public Class Cinematic
                         And Me.ListBoxCameraType.SelectedIndex = Me.ListBoxCameraType.SelectedIndex _
                         And Me.ListBoxOBJ.SelectedIndex = Me.ListBoxOBJ.SelectedIndex
                     lvi = .Add(Me.ListBoxStadium.Text)
-                    lvi.SubItems.Add(CStr(Me.ListBoxOBJ.Text))
-                    lvi.SubItems.Add(CStr(Me.ListBoxCameraType.Text))
+                    lvi.SubItems.Add(Me.ListBoxOBJ.Text)
+                    lvi.SubItems.Add(Me.ListBoxCameraType.Text)
 
-                    relinkvb.ComboBoxStadiums.Items.Add(CStr(ListBoxStadium.Text))
+                    relinkvb.ComboBoxStadiums.Items.Add(ListBoxStadium.Text)
 
                 End With
             Next
@@ -878,10 +878,10 @@ Public Class Cinematic
                         And Me.ListBoxCameraType.SelectedIndex = Me.ListBoxCameraType.SelectedIndex _
                         And Me.ListBoxOBJ.SelectedIndex = Me.ListBoxOBJ.SelectedIndex
                     lvi = .Add(Me.ListBoxStadium.Text)
-                    lvi.SubItems.Add(CStr(Me.ListBoxOBJ.Text))
-                    lvi.SubItems.Add(CStr(Me.ListBoxCameraType.Text))
+                    lvi.SubItems.Add(Me.ListBoxOBJ.Text)
+                    lvi.SubItems.Add(Me.ListBoxCameraType.Text)
 
-                    relinkvb.ComboBoxStadiums.Items.Add(CStr(ListBoxStadium.Text))
+                    relinkvb.ComboBoxStadiums.Items.Add(ListBoxStadium.Text)
 
                 End With
             Next
@@ -944,10 +944,10 @@ Public Class Cinematic
                         And Me.ListBoxCameraType.SelectedIndex = Me.ListBoxCameraType.SelectedIndex _
                         And Me.ListBoxOBJ.SelectedIndex = Me.ListBoxOBJ.SelectedIndex
                     lvi = .Add(Me.ListBoxStadium.Text)
-                    lvi.SubItems.Add(CStr(Me.ListBoxOBJ.Text))
-                    lvi.SubItems.Add(CStr(Me.ListBoxCameraType.Text))
+                    lvi.SubItems.Add(Me.ListBoxOBJ.Text)
+                    lvi.SubItems.Add(Me.ListBoxCameraType.Text)
 
-                    relinkvb.ComboBoxStadiums.Items.Add(CStr(ListBoxStadium.Text))
+                    relinkvb.ComboBoxStadiums.Items.Add(ListBoxStadium.Text)
 
                 End With
             Next
@@ -1010,10 +1010,10 @@ Public Class Cinematic
                         And Me.ListBoxCameraType.SelectedIndex = Me.ListBoxCameraType.SelectedIndex _
                         And Me.ListBoxOBJ.SelectedIndex = Me.ListBoxOBJ.SelectedIndex
                     lvi = .Add(Me.ListBoxStadium.Text)
-                    lvi.SubItems.Add(CStr(Me.ListBoxOBJ.Text))
-                    lvi.SubItems.Add(CStr(Me.ListBoxCameraType.Text))
+                    lvi.SubItems.Add(Me.ListBoxOBJ.Text)
+                    lvi.SubItems.Add(Me.ListBoxCameraType.Text)
 
-                    relinkvb.ComboBoxStadiums.Items.Add(CStr(ListBoxStadium.Text))
+                    relinkvb.ComboBoxStadiums.Items.Add(ListBoxStadium.Text)
 
                 End With
             Next
