@@ -507,9 +507,7 @@ Public Class Cinematic
 
         If openFile.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
-            Dim Dateibin As String
-            Dateibin = openFile.FileName
-            Me.TextBoxPfad.Text = Dateibin
+            Me.TextBoxPfad.Text = openFile.FileName
 
             Dim reader As IO.StreamReader
 
@@ -772,9 +770,7 @@ Public Class Cinematic
 
         If openFile.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
-            Dim Dateibin As String
-            Dateibin = openFile.FileName
-            Me.TextBoxPfad.Text = Dateibin
+            Me.TextBoxPfad.Text = openFile.FileName
 
             Dim reader As IO.StreamReader
 
@@ -839,9 +835,7 @@ Public Class Cinematic
 
         If openFile.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
-            Dim Dateibin As String
-            Dateibin = openFile.FileName
-            Me.TextBoxPfad.Text = Dateibin
+            Me.TextBoxPfad.Text = openFile.FileName
 
             Dim reader As IO.StreamReader
 
@@ -905,9 +899,7 @@ Public Class Cinematic
 
         If openFile.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
-            Dim Dateibin As String
-            Dateibin = openFile.FileName
-            Me.TextBoxPfad.Text = Dateibin
+            Me.TextBoxPfad.Text = openFile.FileName
 
             Dim reader As IO.StreamReader
 
@@ -971,9 +963,7 @@ Public Class Cinematic
 
         If openFile.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
-            Dim Dateibin As String
-            Dateibin = openFile.FileName
-            Me.TextBoxPfad.Text = Dateibin
+            Me.TextBoxPfad.Text = openFile.FileName
 
             Dim reader As IO.StreamReader
 
